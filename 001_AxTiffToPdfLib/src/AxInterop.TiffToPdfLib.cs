@@ -6,7 +6,7 @@ namespace AxTiffToPdfLib {
     /// </summary>
 	[System.ComponentModel.DesignTimeVisibleAttribute(true)]
     [System.Windows.Forms.AxHost.ClsidAttribute("{9484bfbf-5222-46fe-a47c-43deabadea24}")]
-    public class AxTiffToPdf : System.Windows.Forms.AxHost {
+    public class AxTiffToPdf : Stubs.AxHost {
         
         private TiffToPdfLib._DTiffToPdf ocx;
 
@@ -22,7 +22,7 @@ namespace AxTiffToPdfLib {
         public AxTiffToPdf() : 
                 base("9484bfbf-5222-46fe-a47c-43deabadea24") {
             // Routes the AxHost About box request to AboutBox, which needs the control to exist.
-            this.SetAboutBoxDelegate(new System.Windows.Forms.AxHost.AboutBoxDelegate(AboutBox));
+            this.SetAboutBoxDelegate(new Stubs.AxHost.AboutBoxDelegate(AboutBox));
         }
 
 		[System.ComponentModel.DesignerSerializationVisibilityAttribute(System.ComponentModel.DesignerSerializationVisibility.Hidden)]
@@ -222,4 +222,18 @@ namespace AxTiffToPdfLib {
         }
         
 	}
+    
+    /// <summary>
+    /// The sink CreateSink connects to the control's _DTiffToPdfEvents connection point. The
+    /// source interface declares no events, so there is nothing to pass on to the host.
+    /// </summary>
+    [System.Runtime.InteropServices.ClassInterface(System.Runtime.InteropServices.ClassInterfaceType.None)]
+    public class AxTiffToPdfEventMulticaster : TiffToPdfLib._DTiffToPdfEvents {
+        
+        private AxTiffToPdf parent;
+        
+        public AxTiffToPdfEventMulticaster(AxTiffToPdf parent) {
+            this.parent = parent;
+        }
+    }
 }

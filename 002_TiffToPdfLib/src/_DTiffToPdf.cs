@@ -11,6 +11,40 @@ namespace TiffToPdfLib
     public interface _DTiffToPdf
     {
         /// <summary>
+        /// -525 is the standard DISPID_READYSTATE; the control reports 4 (READYSTATE_COMPLETE) once
+        /// it is fully loaded.
+        /// </summary>
+        [System.Runtime.InteropServices.DispId(-525)]
+        int ReadyState
+        {
+            [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.PreserveSig | System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            get;
+        }
+
+        [System.Runtime.InteropServices.DispId(1)]
+        string XLicenseKey
+        {
+            [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.PreserveSig | System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            [return: System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.BStr)]
+            get;
+            [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.PreserveSig | System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            [param: System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.BStr)]
+            set;
+        }
+
+        /// <summary>
+        /// -514 is the standard DISPID_ENABLED.
+        /// </summary>
+        [System.Runtime.InteropServices.DispId(-514)]
+        bool Enabled
+        {
+            [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.PreserveSig | System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            get;
+            [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.PreserveSig | System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            set;
+        }
+
+        /// <summary>
         /// The string is marshaled as a BSTR for the call, and a null string goes across as a null
         /// BSTR. The component adds the page only to a document already begun with NewMultipagePdf.
         /// </summary>
