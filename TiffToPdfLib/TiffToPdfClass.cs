@@ -8,7 +8,7 @@ namespace TiffToPdfLib
     [System.Runtime.InteropServices.GuidAttribute("9484BFBF-5222-46FE-A47C-43DEABADEA24")]
     [System.Runtime.InteropServices.ComSourceInterfaces(typeof(_DTiffToPdfEvents))]
     [System.Runtime.InteropServices.ClassInterface(System.Runtime.InteropServices.ClassInterfaceType.None)]
-    [System.Runtime.InteropServices.TypeLibType((short)38)]
+    [System.Runtime.InteropServices.TypeLibType(System.Runtime.InteropServices.TypeLibTypeFlags.FCanCreate | System.Runtime.InteropServices.TypeLibTypeFlags.FLicensed | System.Runtime.InteropServices.TypeLibTypeFlags.FControl)]
     public class TiffToPdfClass : _DTiffToPdf, TiffToPdf, _DTiffToPdfEvents_Event
     {
         [System.Runtime.InteropServices.DispId(-525)]

@@ -5,7 +5,7 @@ namespace TiffToPdfLib
     /// control's connection point. With no events on the source interface it has no members.
     /// </summary>
     [System.Runtime.InteropServices.ComEventInterface(typeof(_DTiffToPdfEvents), typeof(_DTiffToPdfEvents_EventProvider))]
-    [System.Runtime.InteropServices.TypeLibType((short)16)]
+    [System.Runtime.InteropServices.TypeLibType(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden)]
     [System.Runtime.InteropServices.ComVisible(false)]
     public interface _DTiffToPdfEvents_Event
     {
